@@ -40,6 +40,7 @@ Public Class frmPwd
                 subKey = key.CreateSubKey("System\CurrentControlSet\Services\USBSTOR")
             End If
             subKey.SetValue("Start", "4", Microsoft.Win32.RegistryValueKind.DWord)
+            subKey.Close()
             key.Close()
             frmMain.lblStatus.Text = "Disabled"
             MsgBox("USB has been disabled. Remove any flash drive if any.")
@@ -59,6 +60,7 @@ Public Class frmPwd
                 subKey = key.CreateSubKey("System\CurrentControlSet\Services\USBSTOR")
             End If
             subKey.SetValue("Start", "3", Microsoft.Win32.RegistryValueKind.DWord)
+            subKey.Close()
             key.Close()
             frmMain.lblStatus.Text = "Enabled"
             MsgBox("USB has been enabled. Re-plug the flash drive if any.")

@@ -45,6 +45,7 @@ Public Class frmPwdChange
                 subKey = key.CreateSubKey("SOFTWARE\JalleraSuite\PrireNo")
             End If
             subKey.SetValue("Log", txtPwdNew.Text)
+            subKey.Close()
         Catch ex As Exception
             MsgBox("Error No " & Err.Number & ":" & Err.Description, MsgBoxStyle.Critical)
         End Try
