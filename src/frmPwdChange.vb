@@ -10,6 +10,7 @@ Public Class frmPwdChange
             ReadKey()
             If booPwd Then
                 WriteKey()
+                If Not booPwd Then Exit Sub
             Else
                 MsgBox("Wrong! Re-enter your current password.")
                 txtPwdCurr.Clear()
@@ -48,6 +49,7 @@ Public Class frmPwdChange
             subKey.Close()
         Catch ex As Exception
             MsgBox("Error No " & Err.Number & ":" & Err.Description, MsgBoxStyle.Critical)
+            booPwd = False
         End Try
     End Sub
 
