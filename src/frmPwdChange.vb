@@ -2,7 +2,7 @@ Public Class frmPwdChange
 
     Dim booPwd As Boolean
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
-        If Trim(txtPwdNew.Text) <> Trim(txtPwdRe.Text) Then
+        If txtPwdNew.Text <> txtPwdRe.Text Then
             MsgBox("Mismatch! Re-enter your new password.")
             txtPwdRe.Clear()
             txtPwdRe.Focus()
